@@ -2,7 +2,7 @@
 Partial Class RnmDialog
     Inherits System.Windows.Forms.Form
 
-    'Descartar drectamente el formulario declaracin anulada reemplazando dispose para limpiar la lista de componentes.
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -14,12 +14,12 @@ Partial Class RnmDialog
         End Try
     End Sub
 
-    'Requerido por el Diseador de Windows Forms
+    'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
 
-    'NOTA: el Diseador de Windows Forms necesita el siguiente procedimiento
-    'Se puede modificar usando el Diseador de Windows Forms.  
-    'No lo modifique con el editor de cdigo.
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
